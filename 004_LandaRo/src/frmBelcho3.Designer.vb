@@ -1,0 +1,56 @@
+Partial Class frmBelcho3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents chkKoumoku9 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku7 As System.Windows.Forms.CheckBox
+    Friend WithEvents Koumoku11 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku10 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku9 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku8 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku7 As System.Windows.Forms.Label
+    Friend WithEvents txtJyunjyo As System.Windows.Forms.TextBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents btnFTenki4 As System.Windows.Forms.Button
+    Friend WithEvents btnRenmeiDel4 As System.Windows.Forms.Button
+    Friend WithEvents btnFTenki3 As System.Windows.Forms.Button
+    Friend WithEvents btnRenmeiDel3 As System.Windows.Forms.Button
+    Friend WithEvents btnFTenki2 As System.Windows.Forms.Button
+    Friend WithEvents btnRenmeiDel2 As System.Windows.Forms.Button
+    Friend WithEvents btnFTenki1 As System.Windows.Forms.Button
+    Friend WithEvents btnRenmeiDel1 As System.Windows.Forms.Button
+    Friend WithEvents ckRHyouji2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckRHyouji1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckRHyouji4 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckRHyouji3 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtRenmei4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRenmei3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRenmei2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtRenmei1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtAcreNo As System.Windows.Forms.TextBox
+    Friend WithEvents txtAcreLine As System.Windows.Forms.TextBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents lblBochikanri As System.Windows.Forms.Label
+    Friend WithEvents lblBochi As System.Windows.Forms.Label
+    Friend WithEvents lblBelChiku As System.Windows.Forms.Label
+    Friend WithEvents btnChiku As System.Windows.Forms.Button
+    Friend WithEvents lblBelSuu1 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtTeraShubetu As System.Windows.Forms.TextBox
+    Friend WithEvents btnDeleteMap As System.Windows.Forms.Button
+    Friend WithEvents btnDeleteSendMail As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents btnShubetu As System.Windows.Forms.Button
+    Friend WithEvents btnBochi As System.Windows.Forms.Button
+    Friend WithEvents txtKingaku1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblBKingaku1 As System.Windows.Forms.Label
+    Friend WithEvents txtKingaku2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblBKingaku2 As System.Windows.Forms.Label
+End Class

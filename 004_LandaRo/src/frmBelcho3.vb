@@ -1,0 +1,82 @@
+Imports System.Data.SqlClient
+
+Partial Public Class frmBelcho3
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows フォーム デザイナで生成されたコード "
+
+    ''' <summary>
+    ''' Declaration order here has no effect on layout or tab order. Friend lets any code in the
+    ''' same assembly reach these controls directly. Renaming a field breaks those references and
+    ''' any Handles clause that names it.
+    ''' </summary>
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton0 As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox22 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Koumoku1 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku2 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku3 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku4 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku6 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku5 As System.Windows.Forms.Label
+    Friend WithEvents chkKoumoku6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku1 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtMemo1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMemo2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents txtYagou As System.Windows.Forms.TextBox
+    Friend WithEvents txtBikou1 As System.Windows.Forms.TextBox
+    Friend WithEvents Bikou1 As System.Windows.Forms.Label
+    Friend WithEvents txtBikou2 As System.Windows.Forms.TextBox
+    Friend WithEvents Bikou2 As System.Windows.Forms.Label
+    Friend WithEvents txtBikou3 As System.Windows.Forms.TextBox
+    Friend WithEvents Bikou3 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtMemo3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtYakushoku3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtYakushoku2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtYakushoku1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents btnBikou3 As System.Windows.Forms.Button
+    Friend WithEvents btnBikou2 As System.Windows.Forms.Button
+    Friend WithEvents btnBikou1 As System.Windows.Forms.Button
+    Friend WithEvents btnAddGenzai As System.Windows.Forms.Button
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents txtMapUrl As System.Windows.Forms.TextBox
+    Friend WithEvents btnMap As System.Windows.Forms.Button
+    Friend WithEvents txtMailAddress As System.Windows.Forms.TextBox
+    Friend WithEvents btnSendMail As System.Windows.Forms.Button
+    Friend WithEvents lblChizuID As System.Windows.Forms.Label
+    ''' <summary>
+    ''' Because these fields are WithEvents, assigning another Button to one moves any Handles-bound
+    ''' handlers to the new control. Setting it to Nothing detaches those handlers.
+    ''' </summary>
+    Friend WithEvents btnRegister As System.Windows.Forms.Button
+    Friend WithEvents btnNextRegister As System.Windows.Forms.Button
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkKoumoku11 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku10 As System.Windows.Forms.CheckBox
+#End Region
+
+End Class

@@ -1,0 +1,79 @@
+Partial Public Class frmGenzaiEdit
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows ƒtƒH[ƒ€ ƒfƒUƒCƒi‚Å¶¬‚³‚ê‚½ƒR[ƒh "
+
+    ''' <summary>
+    ''' These fields are WithEvents, so a Handles clause on any of them is attached again whenever
+    ''' the field is reassigned. Renaming a field breaks every Handles clause that names it.
+    ''' </summary>
+    Friend WithEvents Koumoku1 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    ''' <summary>
+    ''' The birth date is split across an era combo box and separate year, month and day text boxes.
+    ''' Each holds free text, so nothing here limits the values to numbers or valid ranges.
+    ''' </summary>
+    Friend WithEvents cmbJapanYear As System.Windows.Forms.ComboBox
+    Friend WithEvents txtBDay As System.Windows.Forms.TextBox
+    Friend WithEvents txtBMonth As System.Windows.Forms.TextBox
+    Friend WithEvents btnEnd As System.Windows.Forms.Button
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents btnAddressCode As System.Windows.Forms.Button
+    Friend WithEvents btnPostalCode As System.Windows.Forms.Button
+    Friend WithEvents txtBYear As System.Windows.Forms.TextBox
+    Friend WithEvents txtSectionName As System.Windows.Forms.TextBox
+    Friend WithEvents txtTelephone As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPostalCode As System.Windows.Forms.TextBox
+    Friend WithEvents txtNameKana As System.Windows.Forms.TextBox
+    Friend WithEvents txtFamilyNameKana As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btnBuddhist As System.Windows.Forms.Button
+    Friend WithEvents txtBikou2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBikou1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblHoumyou As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtZokugara As System.Windows.Forms.TextBox
+    Friend WithEvents lstZokugara As System.Windows.Forms.ListBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents btnSelectHuman As System.Windows.Forms.Button
+    ''' <summary>
+    ''' txtID is a Label, not a TextBox, so the user cannot edit it; only code can set its text.
+    ''' </summary>
+    Friend WithEvents txtID As System.Windows.Forms.Label
+    Friend WithEvents txtHouseNo As System.Windows.Forms.TextBox
+    Friend WithEvents lblSectionCD As System.Windows.Forms.Label
+    Friend WithEvents cmbSeibetsu As System.Windows.Forms.ComboBox
+    Friend WithEvents txtSeizenKaimyou As System.Windows.Forms.TextBox
+    ''' <summary>
+    ''' The Koumoku7 to Koumoku9 check boxes are matched to their labels by number, so keep the
+    ''' numbers in step when adding or removing one.
+    ''' </summary>
+    Friend WithEvents chkKoumoku9 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku8 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku7 As System.Windows.Forms.CheckBox
+    Friend WithEvents Koumoku8 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku9 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku7 As System.Windows.Forms.Label
+    Friend WithEvents txtNenrei As System.Windows.Forms.TextBox
+    Friend WithEvents txtSetainushi As System.Windows.Forms.TextBox
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckKana As System.Windows.Forms.CheckBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+#End Region
+
+End Class
