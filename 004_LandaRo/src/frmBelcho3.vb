@@ -77,6 +77,80 @@ Partial Public Class frmBelcho3
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents chkKoumoku11 As System.Windows.Forms.CheckBox
     Friend WithEvents chkKoumoku10 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents txtFax As System.Windows.Forms.TextBox
+    Friend WithEvents cmbJapanYear As System.Windows.Forms.ComboBox
+    Friend WithEvents txtBDay As System.Windows.Forms.TextBox
+    Friend WithEvents txtBMonth As System.Windows.Forms.TextBox
+    Friend WithEvents lblAcreCD As System.Windows.Forms.Label
+    Friend WithEvents lblAssortmentID As System.Windows.Forms.Label
+    Friend WithEvents lblSectionCD As System.Windows.Forms.Label
+    Friend WithEvents btnEnd As System.Windows.Forms.Button
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents btnAddressCode As System.Windows.Forms.Button
+    Friend WithEvents btnPostalCode As System.Windows.Forms.Button
+    Friend WithEvents txtTeraFee As System.Windows.Forms.TextBox
+    Friend WithEvents txtAcreFee As System.Windows.Forms.TextBox
+    Friend WithEvents txtAcreName As System.Windows.Forms.TextBox
+    Friend WithEvents txtBYear As System.Windows.Forms.TextBox
+    Friend WithEvents txtSectionName As System.Windows.Forms.TextBox
+    Friend WithEvents txtAssortment As System.Windows.Forms.TextBox
+    Friend WithEvents txtPTelephone As System.Windows.Forms.TextBox
+    Friend WithEvents txtTelephone As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtPostalCode As System.Windows.Forms.TextBox
+    Friend WithEvents cmbSex As System.Windows.Forms.ComboBox
+    Friend WithEvents txtNameKana As System.Windows.Forms.TextBox
+    Friend WithEvents txtFamilyNameKana As System.Windows.Forms.TextBox
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents txtFamilyName As System.Windows.Forms.TextBox
+    Friend WithEvents txtHouseNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton16 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton15 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton14 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton13 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton12 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton11 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton10 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton9 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton8 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton7 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton6 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton5 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
 #End Region
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
 
 End Class

@@ -74,6 +74,94 @@ Partial Public Class frmGenzaiEdit
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckKana As System.Windows.Forms.CheckBox
     Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents btnMan As System.Windows.Forms.Button
+    Friend WithEvents btnKazoe As System.Windows.Forms.Button
+    Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents chkKoumoku3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku2 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Koumoku3 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku2 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku5 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku6 As System.Windows.Forms.Label
+    Friend WithEvents Koumoku4 As System.Windows.Forms.Label
+    Friend WithEvents chkKoumoku6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkKoumoku4 As System.Windows.Forms.CheckBox
+    Friend WithEvents txtDankaNo As System.Windows.Forms.TextBox
+    Friend WithEvents lblDankaNo As System.Windows.Forms.Label
+    Friend WithEvents txtEto As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents btnBikou2 As System.Windows.Forms.Button
+    Friend WithEvents btnBikou1 As System.Windows.Forms.Button
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents lblSetainushiName As System.Windows.Forms.Label
+    Friend WithEvents btnYakushoku2 As System.Windows.Forms.Button
+    Friend WithEvents btnYakushoku1 As System.Windows.Forms.Button
+    Friend WithEvents txtHholderName As System.Windows.Forms.TextBox
+    Friend WithEvents txtFamilyName As System.Windows.Forms.TextBox
+    Friend WithEvents txtSeizenKaimyouKana As System.Windows.Forms.TextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents txtYakushoku2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtYakushoku1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Bikou2 As System.Windows.Forms.Label
+    Friend WithEvents Bikou1 As System.Windows.Forms.Label
+    Friend WithEvents btnRegister As System.Windows.Forms.Button
+    Friend WithEvents btnNextRegister As System.Windows.Forms.Button
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents TextBox22 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton16 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton15 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton14 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton13 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton12 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton11 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton10 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton9 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton8 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton7 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton6 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton5 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton0 As System.Windows.Forms.RadioButton
+    Friend WithEvents btnSetaiEdit As System.Windows.Forms.Button
 #End Region
+
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+    End Sub
 
 End Class
