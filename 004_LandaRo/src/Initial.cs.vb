@@ -5,7 +5,7 @@
 Public Class InitialValues
 
     ''' <summary>
-    ''' Looks up Moji1 or Moji2 in the Startup section of JalribexEcho.ini and returns the text. Any
+    ''' Looks up Moji1, Moji2 or EchoFileName in the Startup section of JalribexEcho.ini and returns the text. Any
     ''' other name returns Nothing. The result is typed Object, so callers must cast it to String
     ''' themselves.
     ''' </summary>
@@ -47,6 +47,11 @@ Public Class InitialValues
                 Return strResult
             Case "Moji2"
                 lngStatus = GetPrivateProfileString("Startup", "Moji2", "地区名", sb, _
+                                                    System.Convert.ToUInt32(sb.Capacity), strIniPath)
+                strResult = sb.ToString
+                Return strResult
+            Case "EchoFileName"
+                lngStatus = GetPrivateProfileString("Startup", "EchoFileName", "C:\JalribexEcho\JalribexEcho.mdb", sb, _
                                                     System.Convert.ToUInt32(sb.Capacity), strIniPath)
                 strResult = sb.ToString
                 Return strResult

@@ -43,7 +43,14 @@ Friend Module Module1
     Public GSetainushiName As String
     Public UpdateKB As Boolean
     '信徒異動登録への送り値
-    Public EchoFileName As String
+    ''' <summary>
+    ''' The Echo database that the EchoFileName setting of JalribexEcho.ini names.
+    ''' </summary>
+    Public ReadOnly Property EchoFileName As String
+        Get
+            Return InitialValues.Ini_InitialValues("EchoFileName")
+        End Get
+    End Property
     Public AtenaFileName As String
     Public MSummary As Boolean
     ''' <summary>
