@@ -48,7 +48,7 @@ namespace JalribexEcho
 				catch (Exception ex)
 				{
 					Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex);
-					MessageBox.Show("JalribexEcho.mdb" + (ERRORMSG.InitErrorMsg(14)).ToString(), "データインストール", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+					MessageBox.Show("JalribexEcho.mdb" + (LandaRo.ERRORMSG.InitErrorMsg(14)).ToString(), "データインストール", MessageBoxButtons.OK, MessageBoxIcon.Hand);
 					Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError();
 					Microsoft.VisualBasic.CompilerServices.ProjectData.EndApp();
 					return;
@@ -64,7 +64,7 @@ namespace JalribexEcho
 				catch (Exception ex)
 				{
 					Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex);
-					MessageBox.Show("csv.mdb" + (ERRORMSG.InitErrorMsg(14)).ToString(), "データインストール", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+					MessageBox.Show("csv.mdb" + (LandaRo.ERRORMSG.InitErrorMsg(14)).ToString(), "データインストール", MessageBoxButtons.OK, MessageBoxIcon.Hand);
 					Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError();
 					Microsoft.VisualBasic.CompilerServices.ProjectData.EndApp();
 					return;
@@ -97,11 +97,11 @@ namespace JalribexEcho
 				string strJPTel = null;
 
 				// JALRIBEX／知恵袋
-				Module1.objOleDbconnection = new System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " + JalribexEcho.InitialValues.IniJalribex_InitialValues("JalribexFileName") + ";");
+				Module1.objOleDbconnection = new System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " + LandaRo.InitialValues.IniJalribex_InitialValues("JalribexFileName") + ";");
 				// JALRIBEX／保健指導・ｴｺｰ
-				Module1.EOleDbconnection = new System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " + JalribexEcho.InitialValues.Ini_InitialValues("EchoFileName") + ";");
+				Module1.EOleDbconnection = new System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " + LandaRo.InitialValues.Ini_InitialValues("EchoFileName") + ";");
 				// サラ山岳督
-				Module1.GOleDbconnection = new System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " + JalribexEcho.InitialValues.IniJalribex_InitialValues("GenzaiFileName") + ";");
+				Module1.GOleDbconnection = new System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " + LandaRo.InitialValues.IniJalribex_InitialValues("GenzaiFileName") + ";");
 
 				// MasterUserEntry読み込み(付加意見用データ出力）
 				myOleDbcommand = new System.Data.OleDb.OleDbDataAdapter(new System.Data.OleDb.OleDbCommand("SELECT * FROM MasterUserEntry", Module1.objOleDbconnection));

@@ -1,7 +1,7 @@
-Friend Class ERRORMSG
+Public Class ERRORMSG
 
     ''' <summary>
-    ''' Codes 1 to 13 map to Japanese input messages shown to the user. Code 7 and any other
+    ''' Codes 1 to 14 map to Japanese messages shown to the user. Code 7 and any other
     ''' unlisted code return Nothing.
     ''' </summary>
     Public Shared Function InitErrorMsg(ByVal ERMsg As Long) As String
@@ -30,6 +30,8 @@ Friend Class ERRORMSG
                 InitErrorMsg = "削除対象となるデータがありません。"
             Case 13
                 InitErrorMsg = "施主を入力して下さい。"
+            Case 14
+                InitErrorMsg = "をインストールできませんでした。"
         End Select
     End Function
 
