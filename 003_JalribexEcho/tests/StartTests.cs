@@ -140,9 +140,18 @@ namespace JalribexEcho.Tests
 			return Process.Start(new ProcessStartInfo("./JalribexEcho", "\"" + Program + "\"") { UseShellExecute = false });
 		}
 
-		private static void Xdotool(string args)
+		/// <summary>True once a window with this title is shown, within ten seconds.</summary>
+		private static bool WindowShown(string title)
 		{
-			Process.Start(new ProcessStartInfo("xdotool", args) { UseShellExecute = false }).WaitForExit(10000);
+			for (int wait = 0; wait < 50; wait++)
+			{
+				var info = new ProcessStartInfo("xdotool", "search --name . getwindowname %@") { UseShellExecute = false, RedirectStandardOutput = true, StandardOutputEncoding = System.Text.Encoding.UTF8 };
+				using (Process xdotool = Process.Start(info))
+					if (xdotool.StandardOutput.ReadToEnd().Split('\n').Contains(title))
+						return true;
+				System.Threading.Thread.Sleep(200);
+			}
+			return false;
 		}
 
 		[Fact]
@@ -154,9 +163,9 @@ namespace JalribexEcho.Tests
 				File.Delete("C:/JalribexEcho/EchoBackUpData/csv.mdb");
 				using (Process program = Start())
 				{
-					Xdotool("search --sync --name データインストール");
+					Assert.True(WindowShown("データインストール"));
 					Assert.False(program.HasExited);
-					Xdotool("key Return");
+					Process.Start("xdotool", "key Return").WaitForExit();
 					Assert.True(program.WaitForExit(10000));
 				}
 				Assert.True(File.Exists("C:\\JalribexEcho\\JalribexEcho.mdb"));
@@ -173,7 +182,7 @@ namespace JalribexEcho.Tests
 				LayOut(folder, Temple);
 				using (Process first = Start())
 				{
-					Xdotool("search --sync --name メニュー");
+					Assert.True(WindowShown("メニュー"));
 					Process.Start("rm", "'C:\\JalribexEcho\\csv.mdb'").WaitForExit();
 					using (Process second = Start())
 						Assert.True(second.WaitForExit(10000));
