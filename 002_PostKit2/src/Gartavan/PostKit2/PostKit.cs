@@ -644,7 +644,7 @@ namespace Gartavan.PostKit2
 				if (mode == SplitAddressMode.pkKanji)
 				{
 					bExtend = true;
-					wkAddr = TextConverter.Convert(string_mdEditAddress, res, m_IdxKanaList);
+					wkAddr = TextConverter.ApplyReplacements(string_mdEditAddress, res, m_IdxKanaList);
 				}
 				else
 				{
@@ -885,13 +885,13 @@ namespace Gartavan.PostKit2
 		/// </summary>
 		private void GetRtStructString(ref string m_strTmpPrefKana, ref string strTmpCityKana, ref string strTmpKanaAddress)
 		{
-			m_strTmpPrefKana = TextConverter.Convert(2097152, m_strPrefKana);
-			strTmpCityKana = TextConverter.Convert(2097152, m_strCityKana);
-			strTmpKanaAddress = TextConverter.Convert(2097152, m_strTownKana);
+			m_strTmpPrefKana = TextConverter.NormalizeLocale(2097152, m_strPrefKana);
+			strTmpCityKana = TextConverter.NormalizeLocale(2097152, m_strCityKana);
+			strTmpKanaAddress = TextConverter.NormalizeLocale(2097152, m_strTownKana);
 
-			m_strTmpPrefKana = TextConverter.Convert(4194304, m_strTmpPrefKana);
-			strTmpCityKana = TextConverter.Convert(4194304, strTmpCityKana);
-			strTmpKanaAddress = TextConverter.Convert(4194304, strTmpKanaAddress);
+			m_strTmpPrefKana = TextConverter.NormalizeLocale(4194304, m_strTmpPrefKana);
+			strTmpCityKana = TextConverter.NormalizeLocale(4194304, strTmpCityKana);
+			strTmpKanaAddress = TextConverter.NormalizeLocale(4194304, strTmpKanaAddress);
 
 			if (m_strTmpPrefKana != null)
 			{
@@ -952,7 +952,7 @@ namespace Gartavan.PostKit2
 			}
 
 			// A postal code set by the caller takes priority over the code found from the address.
-			postCode = TextConverter.Convert(4194304, m_strPostCode7);
+			postCode = TextConverter.NormalizeLocale(4194304, m_strPostCode7);
 			postCode = postCode.Trim();
 
 			if (postCode != null && postCode.Length > 0)
@@ -972,9 +972,9 @@ namespace Gartavan.PostKit2
 				flag = true;
 			}
 
-			temp_string_mdEditAddress = TextConverter.Convert(8388608, m_strAddress);
+			temp_string_mdEditAddress = TextConverter.NormalizeLocale(8388608, m_strAddress);
 
-			string_mdEditAddress = TextConverter.Convert(temp_string_mdEditAddress);
+			string_mdEditAddress = TextConverter.TrimSpaces(temp_string_mdEditAddress);
 
 			if (string_mdEditAddress == null || string_mdEditAddress.Length < 1)
 			{
@@ -984,7 +984,7 @@ namespace Gartavan.PostKit2
 
 			res = 0;
 			k = AddressParser.FormatConvert(SplitAddressMode.pkKanji, string_mdEditAddress, ref res, m_TmpIndex);
-			temp_string_mdEditAddress = TextConverter.Convert(string_mdEditAddress, 0, m_IdxKanaList);
+			temp_string_mdEditAddress = TextConverter.ApplyReplacements(string_mdEditAddress, 0, m_IdxKanaList);
 			m = AddressParser.Splitter(SplitAddressMode.pkKanji, ref k, true, ref res, temp_string_mdEditAddress, m_DicMode, m_Idx, m_IdxKanjiList, m_TmpIndex);
 
 			if (m == -1)
@@ -1029,13 +1029,13 @@ namespace Gartavan.PostKit2
 					return "";
 				}
 			}
-			formattedData.Remainder = TextConverter.Convert(4194304, formattedData.Remainder);
+			formattedData.Remainder = TextConverter.NormalizeLocale(4194304, formattedData.Remainder);
 			// When the match failed, status 13 is kept even though a barcode string is returned.
 			if (ret)
 			{
 				m_Status = 0;
 			}
-			return BarcodeRenderer.ConvertPostbarcode(postCode, formattedData.Remainder, false);
+			return BarcodeRenderer.Encode(postCode, formattedData.Remainder, false);
 		}
 
 		public bool SaveBarcodeImage(Image image, string fileName, FileType fileType)
@@ -1058,7 +1058,7 @@ namespace Gartavan.PostKit2
 				return null;
 			}
 
-			return BarcodeRenderer.funcChangeBarcode(barcode, m_ForeColor, m_BackColor, m_RotateType, m_dpiX, m_dpiY, m_dblBarPoint, ref m_Status, true);
+			return BarcodeRenderer.RenderImage(barcode, m_ForeColor, m_BackColor, m_RotateType, m_dpiX, m_dpiY, m_dblBarPoint, ref m_Status, true);
 		}
 
 		/// <summary>
