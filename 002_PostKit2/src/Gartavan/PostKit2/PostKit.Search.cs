@@ -36,9 +36,9 @@ namespace Gartavan.PostKit2
 						{
 							idx.Add(new AddressDataTypes.AreaRecord { JisCode = f[2], Kanji = f[7], Kana = f[4], First = i });
 						}
-						var city = (AddressDataTypes.AreaRecord)idx[idx.Count - 1];
-						city.Count++;
-						idx[idx.Count - 1] = city;
+						var last = (AddressDataTypes.AreaRecord)idx[idx.Count - 1];
+						last.Count++;
+						idx[idx.Count - 1] = last;
 					}
 					string date = File.ReadAllText(Path.Combine(target, StoreConstants.IndexFileName)).Trim();
 					string[] rules = File.ReadAllLines(Path.Combine(target, StoreConstants.SecondaryIndexFileName), Encoding.UTF8);
