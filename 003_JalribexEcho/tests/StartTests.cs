@@ -140,18 +140,24 @@ namespace JalribexEcho.Tests
 			return Process.Start(new ProcessStartInfo("./JalribexEcho", "\"" + Program + "\"") { UseShellExecute = false });
 		}
 
-		/// <summary>True once a window with this title is shown, within ten seconds.</summary>
-		private static bool WindowShown(string title)
+		private static string Xdotool(string args)
+		{
+			var info = new ProcessStartInfo("xdotool", args) { UseShellExecute = false, RedirectStandardOutput = true, StandardOutputEncoding = System.Text.Encoding.UTF8 };
+			using (Process xdotool = Process.Start(info))
+				return xdotool.StandardOutput.ReadToEnd().Trim();
+		}
+
+		/// <summary>The id of the window with this title once it is shown, within ten seconds; null when it is not.</summary>
+		private static string Window(string title)
 		{
 			for (int wait = 0; wait < 50; wait++)
 			{
-				var info = new ProcessStartInfo("xdotool", "search --name . getwindowname %@") { UseShellExecute = false, RedirectStandardOutput = true, StandardOutputEncoding = System.Text.Encoding.UTF8 };
-				using (Process xdotool = Process.Start(info))
-					if (xdotool.StandardOutput.ReadToEnd().Split('\n').Contains(title))
-						return true;
+				foreach (string id in Xdotool("search --name .").Split('\n'))
+					if (id.Length > 0 && Xdotool("getwindowname " + id) == title)
+						return id;
 				System.Threading.Thread.Sleep(200);
 			}
-			return false;
+			return null;
 		}
 
 		[Fact]
@@ -163,10 +169,12 @@ namespace JalribexEcho.Tests
 				File.Delete("C:/JalribexEcho/EchoBackUpData/csv.mdb");
 				using (Process program = Start())
 				{
-					Assert.True(WindowShown("データインストール"));
+					string box = Window("データインストール");
+					Assert.NotNull(box);
 					Assert.False(program.HasExited);
-					Process.Start("xdotool", "key Return").WaitForExit();
-					Assert.True(program.WaitForExit(10000));
+					for (int press = 0; press < 5 && !program.WaitForExit(2000); press++)
+						Xdotool("windowfocus --sync " + box + " key Return");
+					Assert.True(program.HasExited);
 				}
 				Assert.True(File.Exists("C:\\JalribexEcho\\JalribexEcho.mdb"));
 				Assert.False(File.Exists("C:\\JalribexEcho\\csv.mdb"));
@@ -182,7 +190,7 @@ namespace JalribexEcho.Tests
 				LayOut(folder, Temple);
 				using (Process first = Start())
 				{
-					Assert.True(WindowShown("メニュー"));
+					Assert.NotNull(Window("メニュー"));
 					Process.Start("rm", "'C:\\JalribexEcho\\csv.mdb'").WaitForExit();
 					using (Process second = Start())
 						Assert.True(second.WaitForExit(10000));
