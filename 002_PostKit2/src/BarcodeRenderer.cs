@@ -387,7 +387,7 @@ internal sealed partial class BarcodeRenderer
 
     try
     {
-      img = new Bitmap(Width, Height, PixelFormat.Format24bppRgb);
+      img = new Bitmap(Width, Height, PixelFormat.Format32bppArgb);
       img.SetResolution(px, py);
 
       g = Graphics.FromImage(img);
