@@ -391,7 +391,7 @@ internal sealed partial class BarcodeRenderer
       img.SetResolution(px, py);
 
       g = Graphics.FromImage(img);
-      g.FillRectangle(new SolidBrush(cBac), new Rectangle(0, 0, Width, Height));
+      using (Brush brushback = new SolidBrush(cBac)) g.FillRectangle(brushback, new Rectangle(0, 0, Width, Height));
       g.PageUnit = GraphicsUnit.Pixel;
 
       brushfront = new SolidBrush(cFro);
@@ -1179,8 +1179,8 @@ internal sealed partial class BarcodeRenderer
       saved = false;
 }
     finally {
-      // Disposes only when img is null, so a caller-supplied img is never disposed here.
-      if (img == null) imgWork.Dispose();
+      // Disposes only the image rendered here, so a caller-supplied img is never disposed.
+      if (imgWork != img) imgWork.Dispose();
 }
 
     if (!saved) 

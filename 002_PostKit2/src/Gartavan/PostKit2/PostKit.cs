@@ -690,6 +690,8 @@ namespace Gartavan.PostKit2
 						formattedData.NumberText = string_mdEditAddress.Substring(res);
 						m_strTownKanji = "";
 					}
+					formattedData.Prefecture = m_strPrefKana;
+					formattedData.Town = m_strCityKana;
 					PostalCodeFormatter.ApplyKanaFlags(m_KanaType, ref formattedData);
 					m_strPrefKana = formattedData.Prefecture;
 					m_strCityKana = formattedData.Town;
