@@ -95,6 +95,7 @@ namespace JalribexEcho
 				int int_k;
 				int int_len1;
 				string strJPTel = null;
+				string strTelChar;
 
 				// JALRIBEX／知恵袋
 				Module1.objOleDbconnection = new System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " + LandaRo.InitialValues.IniJalribex_InitialValues("JalribexFileName") + ";");
@@ -135,9 +136,9 @@ namespace JalribexEcho
 				{
 					// Each digit picks one kanji from this ten-character table: digit d maps to
 					// position d+1, so "0" gives 〇 and "7" gives 七. A hyphen, space or other
-					// non-digit in Tel1 makes ToInteger throw, which ends the whole try block and
-					// leaves JPTeraTel unset.
-					strJPTel = strJPTel + Microsoft.VisualBasic.Strings.Mid("〇一二三四五六七八九", Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(Microsoft.VisualBasic.Strings.Mid(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel1"].ToString(), int_i, 1)) + 1, 1);
+					// non-digit is kept as it is.
+					strTelChar = Microsoft.VisualBasic.Strings.Mid(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel1"].ToString(), int_i, 1);
+					strJPTel = strJPTel + (Microsoft.VisualBasic.Information.IsNumeric(strTelChar) ? Microsoft.VisualBasic.Strings.Mid("〇一二三四五六七八九", Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(strTelChar) + 1, 1) : strTelChar);
 				}
 				// The kanji string keeps the same "│" separators as TeraTel, so both strings split
 				// into three parts in the same way.
@@ -146,14 +147,16 @@ namespace JalribexEcho
 				int_j = Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(Microsoft.VisualBasic.Strings.Len(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel2"].ToString()));
 				for (int_i = int_j0; int_i <= int_j; int_i++)
 				{
-					strJPTel = strJPTel + Microsoft.VisualBasic.Strings.Mid("〇一二三四五六七八九", Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(Microsoft.VisualBasic.Strings.Mid(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel2"].ToString(), int_i, 1)) + 1, 1);
+					strTelChar = Microsoft.VisualBasic.Strings.Mid(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel2"].ToString(), int_i, 1);
+					strJPTel = strJPTel + (Microsoft.VisualBasic.Information.IsNumeric(strTelChar) ? Microsoft.VisualBasic.Strings.Mid("〇一二三四五六七八九", Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(strTelChar) + 1, 1) : strTelChar);
 				}
 				strJPTel = strJPTel + "│";
 				int int_k0 = 1;
 				int_k = Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(Microsoft.VisualBasic.Strings.Len(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel3"].ToString()));
 				for (int_i = int_k0; int_i <= int_k; int_i++)
 				{
-					strJPTel = strJPTel + Microsoft.VisualBasic.Strings.Mid("〇一二三四五六七八九", Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(Microsoft.VisualBasic.Strings.Mid(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel3"].ToString(), int_i, 1)) + 1, 1);
+					strTelChar = Microsoft.VisualBasic.Strings.Mid(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel3"].ToString(), int_i, 1);
+					strJPTel = strJPTel + (Microsoft.VisualBasic.Information.IsNumeric(strTelChar) ? Microsoft.VisualBasic.Strings.Mid("〇一二三四五六七八九", Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(strTelChar) + 1, 1) : strTelChar);
 				}
 				Module1.JPTeraTel = strJPTel;
 

@@ -116,7 +116,7 @@ namespace JalribexEcho.Tests
 		}
 
 		[Fact]
-		public void HyphenInTheFirstNumberLeavesJPTeraTelUnset()
+		public void HyphensInANumberStayInJPTeraTel()
 		{
 			using (var folder = new TestFolder())
 			{
@@ -125,10 +125,10 @@ namespace JalribexEcho.Tests
 				using (var answer = new DialogAnswerer())
 				{
 					Assert.True(RunMain());
-					Assert.Single(answer.Seen);
+					Assert.Empty(answer.Seen);
 				}
 				Assert.Equal("０３－１２３４－５６７８││０９０", Module1.TeraTel);
-				Assert.Null(Module1.JPTeraTel);
+				Assert.Equal("〇三-一二三四-五六七八││〇九〇", Module1.JPTeraTel);
 			}
 		}
 
