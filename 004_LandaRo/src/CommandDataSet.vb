@@ -20,7 +20,7 @@ Public Class CommandDataSet
             Case "Genzai"
                 danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & InitialValues.IniJalribex_InitialValues("GenzaiFileName") & ";")
             Case "Atena"
-                danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = c:\jalribex2004\Atena.mdb;")
+                danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & InitialValues.IniJalribex_InitialValues("AtenaFileName") & ";")
             Case "Jalribex"
                 danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & " " & InitialValues.IniJalribex_InitialValues("JalribexFileName") & ";")
             Case "Chizu"
@@ -66,7 +66,7 @@ Public Class CommandDataSet
             Case "Genzai"
                 danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & InitialValues.IniJalribex_InitialValues("GenzaiFileName") & ";")
             Case "Atena"
-                danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = c:\jalribex2004\Atena.mdb;")
+                danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & InitialValues.IniJalribex_InitialValues("AtenaFileName") & ";")
             Case "Jalribex"
                 danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & " " & InitialValues.IniJalribex_InitialValues("JalribexFileName") & ";")
             Case "Chizu"
@@ -105,10 +105,8 @@ Public Class CommandDataSet
         Select Case MDBName
             Case "Genzai"
                 danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & InitialValues.IniJalribex_InitialValues("GenzaiFileName") & ";")
-            ' Here "Atena" resolves through AtenaFileName, while the other methods in this class
-            ' use a fixed path.
             Case "Atena"
-                danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & AtenaFileName & ";")
+                danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & InitialValues.IniJalribex_InitialValues("AtenaFileName") & ";")
             Case "Jalribex"
                 danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & " " & InitialValues.IniJalribex_InitialValues("JalribexFileName") & ";")
             Case "Chizu"
@@ -145,7 +143,7 @@ Public Class CommandDataSet
             Case "Genzai"
                 danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & InitialValues.IniJalribex_InitialValues("GenzaiFileName") & ";")
             Case "Atena"
-                danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = c:\jalribex2004\Atena.mdb;")
+                danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & InitialValues.IniJalribex_InitialValues("AtenaFileName") & ";")
             Case "Jalribex"
                 danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & " " & InitialValues.IniJalribex_InitialValues("JalribexFileName") & ";")
             Case "Chizu"
@@ -189,7 +187,7 @@ Public Class CommandDataSet
             Case "Genzai"
                 danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & InitialValues.IniJalribex_InitialValues("GenzaiFileName") & ";")
             Case "Atena"
-                danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = c:\jalribex2004\Atena.mdb;")
+                danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & InitialValues.IniJalribex_InitialValues("AtenaFileName") & ";")
             Case "Jalribex"
                 danOleDbconnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & " " & InitialValues.IniJalribex_InitialValues("JalribexFileName") & ";")
             Case "Chizu"

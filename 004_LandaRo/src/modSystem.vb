@@ -60,15 +60,15 @@ Module modSystem
                 If bContains = True Then
                     ' Start index -1 searches the whole list; the result is the zero-based index,
                     ' or -1 when nothing matches.
-                    lRc = SendMessagebyString(ctl.hWnd, CB_FINDSTRINGEXACT, -1, sItem)
+                    lRc = SendMessagebyString(ctl.Handle.ToInt32, CB_FINDSTRINGEXACT, -1, sItem)
                 Else
-                    lRc = SendMessagebyString(ctl.hWnd, CB_FINDSTRING, -1, sItem)
+                    lRc = SendMessagebyString(ctl.Handle.ToInt32, CB_FINDSTRING, -1, sItem)
                 End If
             Case "ListBox"
                 If bContains = True Then
-                    lRc = SendMessagebyString(ctl.hWnd, LB_FINDSTRINGEXACT, -1, sItem)
+                    lRc = SendMessagebyString(ctl.Handle.ToInt32, LB_FINDSTRINGEXACT, -1, sItem)
                 Else
-                    lRc = SendMessagebyString(ctl.hWnd, LB_FINDSTRING, -1, sItem)
+                    lRc = SendMessagebyString(ctl.Handle.ToInt32, LB_FINDSTRING, -1, sItem)
                 End If
         End Select
         LookupItem = lRc

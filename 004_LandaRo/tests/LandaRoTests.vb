@@ -57,6 +57,14 @@ Public Class LandaRoTests
             Assert.Equal(1L, CommandDataSet.FormInitRMaxID("SELECT Max(ID) AS TotalCount FROM Chizu", "Chizu", "Chizu"))
             Assert.Equal(2L, CommandDataSet.FormInitRMaxID("SELECT Max(ID) AS TotalCount FROM Master", "Master", "Other"))
             Assert.Null(CommandDataSet.FormInitSelectData("SELECT ID FROM Chizu", "Chizu", "ID", "Chizu"))
+            ' Every method reaches the same Atena database.
+            Directory.CreateDirectory("c:/jalribex2004")
+            TestFolder.Execute("c:/jalribex2004/Atena.mdb", "CREATE TABLE Atena (ID LONG)")
+            Using New DialogAnswerer()
+                Assert.False(CommandDataSet.RegisterSearchCreate("INSERT INTO Atena VALUES (1)", "SELECT * FROM Atena", "Atena", "Atena"))
+                Assert.False(CommandDataSet.DeleteSearchCreate("DELETE FROM Atena WHERE ID = 1", "SELECT * FROM Atena", "Atena", "Atena"))
+            End Using
+            Assert.Equal(0L, TestFolder.Query("c:/jalribex2004/Atena.mdb", "SELECT Count(*) FROM Atena").Rows(0)(0))
         End Using
     End Sub
 
@@ -108,6 +116,9 @@ Public Class LandaRoTests
         Assert.Equal("大正", New clsJapaneseYear(#7/31/1912#).JapaneseCalendar)
         Assert.Equal("昭和", New clsJapaneseYear(#1/7/1989#).JapaneseCalendar)
         Assert.Equal("平成", New clsJapaneseYear(#1/8/1989#).JapaneseCalendar)
+        Assert.Equal("平成", New clsJapaneseYear(#4/30/2019#).JapaneseCalendar)
+        Assert.Equal("令和", New clsJapaneseYear(#5/1/2019#).JapaneseCalendar)
+        Assert.Equal("令和", New clsJapaneseYear(Now).JapaneseCalendar)
         Assert.Equal("", New clsJapaneseYear(Now.AddDays(1)).JapaneseCalendar)
     End Sub
 End Class
