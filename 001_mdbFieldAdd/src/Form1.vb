@@ -162,6 +162,9 @@ Public Class Form1
                 Catch ex As Exception
                 End Try
             Catch ex As Exception
+                ' A database that cannot be opened stops the check, as a failed backup does.
+                MessageBox.Show(ex.Message, "データチェック", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                GoTo line1
             Finally
                 cn2.Close()
                 cn2.Dispose()
@@ -190,6 +193,7 @@ Public Class Form1
                 Next
 
             Catch ex As Exception
+                MessageBox.Show(ex.Message, "データチェック", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Finally
                 If Not db Is Nothing Then
                     db.Close()
@@ -253,7 +257,7 @@ Public Class Form1
 
             MessageBox.Show("終了しました。", "データチェック", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
-        ' Runs whether the user answered Yes or No; only the backup-failure jump skips it.
+        ' Runs whether the user answered Yes or No; only the jumps after a failed open or backup skip it.
         Shell("C:\JalribexEcho\dataconv.exe", AppWinStyle.NormalFocus)
 line1:
 

@@ -83,7 +83,7 @@ Public Class DatabaseCheckTests
     End Sub
 
     <Fact>
-    Public Sub FailedBackupSkipsTheDeletionsAndTheLaunch()
+    Public Sub FailedOpenOrBackupSkipsTheDeletionsAndTheLaunch()
         Using folder As New TestFolder
             LayOut()
             Try
@@ -94,6 +94,9 @@ Public Class DatabaseCheckTests
                 File.Delete(echoIni)
             End Try
             Assert.Equal(4L, TestFolder.Query(Echo, "SELECT Count(*) FROM EchoBeliever").Rows(0)(0))
+            ' A database that cannot be opened shows its error and stops there.
+            File.Delete(Echo)
+            Assert.StartsWith("データチェック|", RunCheck(DialogResult.Yes, DialogResult.OK).Last())
             Assert.False(DataconvStarted())
         End Using
     End Sub
