@@ -1,7 +1,7 @@
 Partial Public Class frmGenzaiEdit
     Inherits System.Windows.Forms.Form
 
-#Region " Windows ƒtƒH[ƒ€ ƒfƒUƒCƒi‚Å¶¬‚³‚ê‚½ƒR[ƒh "
+#Region " Windows フォーム デザイナで生成されたコード "
 
     ''' <summary>
     ''' These fields are WithEvents, so a Handles clause on any of them is attached again whenever

@@ -24,7 +24,6 @@ Module modSystem
     '  Main
     ' *************************************************************
     Sub Main()
-        Dim thisProc As Process = Process.GetCurrentProcess
         Dim vFrm As System.Windows.Forms.Form
         vFrm = New frmSearchGenzai
         ' Run returns only when this window closes, so closing it ends the program.
