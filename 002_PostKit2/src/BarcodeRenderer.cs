@@ -9,7 +9,7 @@ internal sealed partial class BarcodeRenderer
 {
   /// <summary>
   /// Pixel geometry for one render. Origin holds the x and y dpi, not a position, and Scale is the
-  /// size factor; both feed Pic2mm. After SetModTable, UpperHeight + MainHeight + LowerHeight
+  /// size factor; both feed MmToPixel. After SetModTable, UpperHeight + MainHeight + LowerHeight
   /// always equals Pitch.
   /// </summary>
   private struct BarcodeLayout
@@ -43,7 +43,7 @@ internal sealed partial class BarcodeRenderer
   }
 
   private const short MAXBARCNT = 20;
-  private const short CC1 = 1;
+  private const short SLOT_HUNDREDS = 1;
   private const short cntW = 13;
   private const int BARHEIGHT = 36;
   private const int BARWIDTH = 24;
@@ -62,9 +62,9 @@ internal sealed partial class BarcodeRenderer
     '〇', '一', '二', '三', '四', '五', '六', '七', '八', '九', '十', '百', '千'
   };
 
-  private const short CC2 = 0;
-  private const short CC3 = 2;
-  private const int START_BIT = 3;
+  private const short SLOT_THOUSANDS = 0;
+  private const short SLOT_TENS = 2;
+  private const short SLOT_ONES = 3;
 
   /// <summary>
   /// Normalize input code 運送便コード変換
@@ -298,9 +298,9 @@ internal sealed partial class BarcodeRenderer
     }
 
     // Only the first 13 normalized characters are encoded; the rest are discarded.
-    if (tmp.Length > 13)
+    if (tmp.Length > MAXCODECNT)
     {
-      pre = 13;
+      pre = MAXCODECNT;
     }
     else
     {
@@ -320,7 +320,7 @@ internal sealed partial class BarcodeRenderer
     {
       // Pads to 13 positions with CC4, weight 14 each. When letters already push the count to 13
       // or more, nothing is added.
-      for (i = 0; i < 13 - alphaCnt; i++)
+      for (i = 0; i < MAXCODECNT - alphaCnt; i++)
       {
         bCode.Append(" CC4");
         checkDigit += 14;
@@ -366,10 +366,10 @@ internal sealed partial class BarcodeRenderer
   {
     //setting up fundamental parameter
     int modD, pc, cnt, Width, Height;
-    // Origin carries the x/y dpi. BarWidth is Pic2mm of MARGINLINEH (6 units), half the SPACEW
+    // Origin carries the x/y dpi. BarWidth is MmToPixel of MARGINLINEH (6 units), half the SPACEW
     // pitch of 12, so bars and gaps have equal width before rounding.
     BarcodeLayout infoBar = new BarcodeLayout(new Point(px, py), FontSize, 0, 0, 0, 0, 0);
-    infoBar.BarWidth = Pic2mm(infoBar.Origin.X, infoBar.Scale, MARGINLINEH);
+    infoBar.BarWidth = MmToPixel(infoBar.Origin.X, infoBar.Scale, MARGINLINEH);
 
     //setting up reference start point
     Point pointTop = new Point(SPACEW, 0);
@@ -410,7 +410,7 @@ internal sealed partial class BarcodeRenderer
         {
           //output 'hypen'
           OutputDataHypen(infoBar, ref pointTop, brushfront, g);
-          modD += 10;
+          modD += HYPHENCODE;
           pc++;
         }
         else if (SearchNo[cnt] >= '0' && SearchNo[cnt] <= '9')
@@ -428,7 +428,7 @@ internal sealed partial class BarcodeRenderer
           pc++;
 
           //output data 1
-          if (pc != 20)
+          if (pc != MAXBARCNT)
           {
             int tmp = SearchNo[cnt] - 'A';
             string str = tmp.ToString();
@@ -446,7 +446,7 @@ internal sealed partial class BarcodeRenderer
           pc++;
 
           //output data 2
-          if (pc != 20)
+          if (pc != MAXBARCNT)
           {
             int tmp = SearchNo[cnt] - 'K';
             string str = tmp.ToString();
@@ -464,7 +464,7 @@ internal sealed partial class BarcodeRenderer
           pc++;
 
           //output data 3
-          if (pc != 20)
+          if (pc != MAXBARCNT)
           {
             int tmp = SearchNo[cnt] - 'U';
             string str = tmp.ToString();
@@ -474,14 +474,14 @@ internal sealed partial class BarcodeRenderer
             pc++;
           }
         }
-        if (pc >= 20)
+        if (pc >= MAXBARCNT)
         {
           break;
         }
       }
 
       //output control charactor 4
-      for (cnt = pc; cnt < 20; cnt++)
+      for (cnt = pc; cnt < MAXBARCNT; cnt++)
       {
         OutputDataE('4', infoBar, ref pointTop, brushfront, g);
         modD += 14;
@@ -546,7 +546,7 @@ internal sealed partial class BarcodeRenderer
       check = 0;
     }
     else {
-      check = ((int)(cnt/19) + 1)*19 - cnt;
+      check = (cnt/19 + 1)*19 - cnt;
     }
     return check;
   }
@@ -557,7 +557,7 @@ internal sealed partial class BarcodeRenderer
     // Mirrors OutputNumber(int): 10 is a hyphen, 11–18 are CC1–CC8, and 0–9 stay digits.
     switch(no)
     {
-      case 10:
+      case HYPHENCODE:
         ret = "-";
         break;
       case 11:
@@ -623,7 +623,7 @@ internal sealed partial class BarcodeRenderer
       ret.Append(c);
       pc++;
       append = false;
-      return 10;
+      return HYPHENCODE;
     }
 
     int sum = 0;
@@ -634,7 +634,7 @@ internal sealed partial class BarcodeRenderer
         ret.Append(" CC1");
         sum = 11;
         pc++;
-        if (pc != 13)
+        if (pc != MAXCODECNT)
         {
           n = c - 'A';
           sum += n;
@@ -648,7 +648,7 @@ internal sealed partial class BarcodeRenderer
       {
         sum = 11;
         pc++;
-        if (pc != 13)
+        if (pc != MAXCODECNT)
         {
           n = c - 'A';
           sum += n;
@@ -667,7 +667,7 @@ internal sealed partial class BarcodeRenderer
         ret.Append(" CC2");
         sum = 12;
         pc++;
-        if (pc != 13)
+        if (pc != MAXCODECNT)
         {
           n = c - 'K';
           sum += n;
@@ -681,7 +681,7 @@ internal sealed partial class BarcodeRenderer
       {
         sum = 12;
         pc++;
-        if (pc != 13)
+        if (pc != MAXCODECNT)
         {
           n = c - 'K';
           sum += n;
@@ -700,7 +700,7 @@ internal sealed partial class BarcodeRenderer
         ret.Append(" CC3");
         sum = 13;
         pc++;
-        if (pc != 13)
+        if (pc != MAXCODECNT)
         {
           n = c - 'U';
           sum += n;
@@ -714,7 +714,7 @@ internal sealed partial class BarcodeRenderer
       {
         sum = 13;
         pc++;
-        if (pc != 13)
+        if (pc != MAXCODECNT)
         {
           n = c - 'U';
           sum += n;
@@ -742,7 +742,7 @@ internal sealed partial class BarcodeRenderer
     // Accepts 0–18, the CountCheck range; 0–9 go to the char overload by their first digit.
     switch (num)
     {
-      case 10:
+      case HYPHENCODE:
         //output hyphen(-)
         OutputDataHypen(setting, ref drawingPoint, b, g);
         break;          
@@ -1022,8 +1022,8 @@ internal sealed partial class BarcodeRenderer
   {
     // Scales from the logical coordinate each time instead of adding pixel steps, so rounding
     // never accumulates along the 67 bars.
-    int shiftX = Pic2mm(setting.Origin.X, setting.Scale, drawingPoint.X);
-    int shiftY = Pic2mm(setting.Origin.Y, setting.Scale, drawingPoint.Y);
+    int shiftX = MmToPixel(setting.Origin.X, setting.Scale, drawingPoint.X);
+    int shiftY = MmToPixel(setting.Origin.Y, setting.Scale, drawingPoint.Y);
 
     drawingPoint.X = shiftX;
     drawingPoint.Y = shiftY;
@@ -1038,12 +1038,11 @@ internal sealed partial class BarcodeRenderer
   /// <param name="size">fontsize</param>
   /// <param name="mm">point</param>
   /// <returns></returns>
-  private static int Pic2mm(int dpi, double size, int mm)
+  private static int MmToPixel(int dpi, double size, int mm)
   {
-    double portion = (double)mm;
     // Rounds half up: logical × scale / 100 / 25.4 × dpi. E.g. 36 at scale 100 and 254 dpi gives
     // 360.
-    return (int)Math.Floor(portion * size / 100.0 / 25.4 * dpi + 0.5);
+    return (int)Math.Floor(mm * size / 100.0 / 25.4 * dpi + 0.5);
   }
 
   /// <summary>
@@ -1054,8 +1053,8 @@ internal sealed partial class BarcodeRenderer
   /// <param name="Height">height</param>
   private static void GetBarSize(BarcodeLayout infoBar, ref int Width, ref int Height)
   {
-    Height = Pic2mm(infoBar.Origin.Y, infoBar.Scale, BARHEIGHT);
-    Width = Pic2mm(infoBar.Origin.X, infoBar.Scale, 822);
+    Height = MmToPixel(infoBar.Origin.Y, infoBar.Scale, BARHEIGHT);
+    Width = MmToPixel(infoBar.Origin.X, infoBar.Scale, 822);
   }
 
 
@@ -1247,23 +1246,22 @@ internal sealed partial class BarcodeRenderer
 
       if (tmp <= 9)
       {
-        bitcount((short)START_BIT, tmp, bitCnt);
+        bitcount(SLOT_ONES, tmp, bitCnt);
       }
       else if (tmp == 10)
       {
-        bitcount(CC3, tmp, bitCnt);
+        bitcount(SLOT_TENS, tmp, bitCnt);
       }
       else if (tmp == 11)
       {
-        bitcount(CC1, tmp, bitCnt);
+        bitcount(SLOT_HUNDREDS, tmp, bitCnt);
       }
       else
       {
-        bitcount(CC2, tmp, bitCnt);
+        bitcount(SLOT_THOUSANDS, tmp, bitCnt);
       }
     }
 
-    tmp = 0;
     for (tmp = 0; tmp < 4; tmp++)
     {
       if (bitCnt[tmp] == '@')
@@ -1291,40 +1289,40 @@ internal sealed partial class BarcodeRenderer
     {
       default :
         break;
-      case CC1 :
+      case SLOT_HUNDREDS :
         if (bitCount[3] != '@')
         {
-          bitCount[CC1] = bitCount[3];
+          bitCount[SLOT_HUNDREDS] = bitCount[3];
           bitCount[3] = '@';
         }
         else
         {
-          bitCount[CC1] = '1';
+          bitCount[SLOT_HUNDREDS] = '1';
         }
       break;
-      case CC2 :
+      case SLOT_THOUSANDS :
         if (bitCount[3] != '@')
         {
-          bitCount[CC2] = bitCount[3];
+          bitCount[SLOT_THOUSANDS] = bitCount[3];
           bitCount[3] = '@';
         }
         else
         {
-          bitCount[CC2] = '1';
+          bitCount[SLOT_THOUSANDS] = '1';
         }
       break;
-      case CC3 :
+      case SLOT_TENS :
         if (bitCount[3] != '@')
         {
-          bitCount[CC3] = bitCount[3];
+          bitCount[SLOT_TENS] = bitCount[3];
           bitCount[3] = '@';
         }
         else
         {
-          bitCount[CC3] = '1';
+          bitCount[SLOT_TENS] = '1';
         }
       break;
-      case START_BIT :
+      case SLOT_ONES :
         if (bitCount[3] == '@')
         {
           bitCount[3] = (char)('0'+data);
