@@ -65,8 +65,8 @@ internal static class AddressMatcher
       return false;
     }
     Fill(dic[found], ref data);
-    data.MatchedText = TownName(SplitAddressMode.pkKanji, dic[found]);
-    data.NumberText = TownName(SplitAddressMode.pkKana, dic[found]);
+    data.TownKanji = TownName(SplitAddressMode.pkKanji, dic[found]);
+    data.TownKana = TownName(SplitAddressMode.pkKana, dic[found]);
     data.Remainder = address.Substring(res + length);
     return true;
   }
@@ -81,12 +81,12 @@ internal static class AddressMatcher
 
   private static void Fill(AddressDataTypes.AddressRecord record, ref AddressDataTypes.MatchResult data)
   {
-    data.MatchedText = record.TownKanji;
-    data.Prefecture = record.PrefKana;
-    data.Town = record.CityKana;
-    data.NumberText = record.TownKana;
+    data.TownKanji = record.TownKanji;
+    data.PrefKana = record.PrefKana;
+    data.CityKana = record.CityKana;
+    data.TownKana = record.TownKana;
     data.Remainder = "";
-    data.Score = int.Parse(record.PostCode7);
+    data.PostCode7 = int.Parse(record.PostCode7);
     data.PostCode5 = record.PostCode5;
     data.PrefKanji = record.PrefKanji;
     data.CityKanji = record.CityKanji;
@@ -137,17 +137,17 @@ internal static class AddressMatcher
           var data = new AddressDataTypes.MatchResult();
           MatchIndexedRecord(fs, dic, idx, tmpIndex, i, tmpList, ref data);
           PostalCodeFormatter.ApplyKanaFlags(kanaType, ref data);
-          string code = data.Score.ToString("d07");
+          string code = data.PostCode7.ToString("d07");
           writer.WriteStartElement("Address");
           writer.WriteElementString("PostCode7", hyphen ? code.Insert(3, "-") : code);
           writer.WriteElementString("PostCode5", data.PostCode5);
           writer.WriteElementString("JisCode", data.JisCode);
           writer.WriteElementString("PrefKanji", data.PrefKanji);
           writer.WriteElementString("CityKanji", data.CityKanji);
-          writer.WriteElementString("TownKanji", data.MatchedText);
-          writer.WriteElementString("PrefKana", data.Prefecture);
-          writer.WriteElementString("CityKana", data.Town);
-          writer.WriteElementString("TownKana", data.NumberText);
+          writer.WriteElementString("TownKanji", data.TownKanji);
+          writer.WriteElementString("PrefKana", data.PrefKana);
+          writer.WriteElementString("CityKana", data.CityKana);
+          writer.WriteElementString("TownKana", data.TownKana);
           writer.WriteEndElement();
         }
         writer.WriteEndElement();

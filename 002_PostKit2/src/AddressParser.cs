@@ -13,7 +13,7 @@ internal static class AddressParser
   /// </summary>
   public static bool TryNormalizeAddress(SplitAddressMode mode, string address, ref string edited)
   {
-    uint flags = mode == SplitAddressMode.pkKanji ? 0x800000u : 0x600000u;
+    uint flags = mode == SplitAddressMode.pkKanji ? NativeMethods.LCMAP_FULLWIDTH : NativeMethods.LCMAP_KATAKANA | NativeMethods.LCMAP_HALFWIDTH;
     edited = TextConverter.TrimSpaces(TextConverter.NormalizeLocale(flags, address)).Replace(" ", "");
     return edited.Length > 0;
   }

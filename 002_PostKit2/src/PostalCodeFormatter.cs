@@ -2,11 +2,6 @@ using Gartavan.PostKit2;
 
 internal static class PostalCodeFormatter
 {
-  private const uint LCMAP_HIRAGANA = 0x100000;
-  private const uint LCMAP_KATAKANA = 0x200000;
-  private const uint LCMAP_HALFWIDTH = 0x400000;
-  private const uint LCMAP_FULLWIDTH = 0x800000;
-
   /// <summary>
   /// Turns the prefecture's, the city's and the town's kana of a result into the chosen kind.
   /// </summary>
@@ -16,18 +11,18 @@ internal static class PostalCodeFormatter
     switch (kanaType)
     {
       case KanaType.pkKatakanaFull:
-        flags = LCMAP_KATAKANA | LCMAP_FULLWIDTH;
+        flags = NativeMethods.LCMAP_KATAKANA | NativeMethods.LCMAP_FULLWIDTH;
         break;
       case KanaType.pkHiragana:
-        flags = LCMAP_HIRAGANA | LCMAP_FULLWIDTH;
+        flags = NativeMethods.LCMAP_HIRAGANA | NativeMethods.LCMAP_FULLWIDTH;
         break;
       default:
-        flags = LCMAP_KATAKANA | LCMAP_HALFWIDTH;
+        flags = NativeMethods.LCMAP_KATAKANA | NativeMethods.LCMAP_HALFWIDTH;
         break;
     }
-    data.Prefecture = TextConverter.NormalizeLocale(flags, data.Prefecture);
-    data.Town = TextConverter.NormalizeLocale(flags, data.Town);
-    data.NumberText = TextConverter.NormalizeLocale(flags, data.NumberText);
+    data.PrefKana = TextConverter.NormalizeLocale(flags, data.PrefKana);
+    data.CityKana = TextConverter.NormalizeLocale(flags, data.CityKana);
+    data.TownKana = TextConverter.NormalizeLocale(flags, data.TownKana);
   }
 
   /// <summary>

@@ -114,7 +114,7 @@ namespace Gartavan.PostKit2
 		{
 			ClearOutFields(false);
 			PostalCodeFormatter.ApplyKanaFlags(m_KanaType, ref data);
-			m_strPostCode7 = data.Score.ToString("d07");
+			m_strPostCode7 = data.PostCode7.ToString("d07");
 			if (m_bHyphen)
 			{
 				m_strPostCode7 = m_strPostCode7.Insert(3, "-");
@@ -122,10 +122,10 @@ namespace Gartavan.PostKit2
 			m_strPostCode5 = data.PostCode5;
 			m_strPrefKanji = data.PrefKanji;
 			m_strCityKanji = data.CityKanji;
-			m_strTownKanji = data.MatchedText;
-			m_strPrefKana = data.Prefecture;
-			m_strCityKana = data.Town;
-			m_strTownKana = data.NumberText;
+			m_strTownKanji = data.TownKanji;
+			m_strPrefKana = data.PrefKana;
+			m_strCityKana = data.CityKana;
+			m_strTownKana = data.TownKana;
 			m_strJisCode = data.JisCode;
 		}
 	}

@@ -580,7 +580,7 @@ namespace Gartavan.PostKit2
 		{
 			bool bExtend = false;
 			string wkAddr;
-			string string_mdEditAddress = null;
+			string strEditAddress = null;
 			int m, k, res;
 
 			int nRetryCount = m_nRetryCount;
@@ -629,7 +629,7 @@ namespace Gartavan.PostKit2
 				ClearOutFields(false);
 				return false;
 			}
-			else if (!AddressParser.TryNormalizeAddress(mode, m_strAddress, ref string_mdEditAddress))
+			else if (!AddressParser.TryNormalizeAddress(mode, m_strAddress, ref strEditAddress))
 			{
 				m_Status = 11;
 				ClearOutFields(false);
@@ -638,17 +638,17 @@ namespace Gartavan.PostKit2
 			else
 			{
 				res = 0;
-				k = AddressParser.FormatConvert(mode, string_mdEditAddress, ref res, m_TmpIndex);
+				k = AddressParser.FormatConvert(mode, strEditAddress, ref res, m_TmpIndex);
 				// The kanji mode converts the address through the kana index before splitting, so
 				// bExtend tells the splitter that this extra step was done.
 				if (mode == SplitAddressMode.pkKanji)
 				{
 					bExtend = true;
-					wkAddr = TextConverter.ApplyReplacements(string_mdEditAddress, res, m_IdxKanaList);
+					wkAddr = TextConverter.ApplyReplacements(strEditAddress, res, m_IdxKanaList);
 				}
 				else
 				{
-					wkAddr = string_mdEditAddress;
+					wkAddr = strEditAddress;
 				}
 				m = AddressParser.Splitter(mode, ref k, bExtend, ref res, wkAddr, m_DicMode, m_Idx, m_IdxKanjiList, m_TmpIndex);
 				if (m == -1)
@@ -660,19 +660,19 @@ namespace Gartavan.PostKit2
 				AddressParser.getJis(m, m_Idx, m_TmpIndex, ref m_strJisCode, ref m_strPrefKana, ref m_strPrefKanji, ref m_strCityKana, ref m_strCityKanji);
 				AddressDataTypes.MatchResult formattedData;
 				formattedData = new AddressDataTypes.MatchResult();
-				if (AddressMatcher.MatchAddressText(k, m, ref formattedData, string_mdEditAddress, res, false, mode, m_Flag, m_fs, m_Dic, m_Idx, m_TmpIndex, m_IdxKanaList))
+				if (AddressMatcher.MatchAddressText(k, m, ref formattedData, strEditAddress, res, false, mode, m_Flag, m_fs, m_Dic, m_Idx, m_TmpIndex, m_IdxKanaList))
 				{
-					m_strTownKanji = formattedData.MatchedText;
-					if(formattedData.Prefecture == null)
-					formattedData.Prefecture = m_strPrefKana;
+					m_strTownKanji = formattedData.TownKanji;
+					if(formattedData.PrefKana == null)
+					formattedData.PrefKana = m_strPrefKana;
 
-					if(formattedData.Town == null)
-					formattedData.Town = m_strCityKana;
+					if(formattedData.CityKana == null)
+					formattedData.CityKana = m_strCityKana;
 
 					PostalCodeFormatter.ApplyKanaFlags(m_KanaType, ref formattedData);
-					m_strPrefKana = formattedData.Prefecture;
-					m_strCityKana = formattedData.Town;
-					m_strTownKana = formattedData.NumberText;
+					m_strPrefKana = formattedData.PrefKana;
+					m_strCityKana = formattedData.CityKana;
+					m_strTownKana = formattedData.TownKana;
 					m_strNo = formattedData.Remainder;
 					m_Status = 0;
 					return true;
@@ -681,21 +681,21 @@ namespace Gartavan.PostKit2
 				{
 					if (mode == SplitAddressMode.pkKanji)
 					{
-						formattedData.NumberText = "";
+						formattedData.TownKana = "";
 						formattedData.Remainder = "";
-						m_strTownKanji = string_mdEditAddress.Substring(res);
+						m_strTownKanji = strEditAddress.Substring(res);
 					}
 					else
 					{
-						formattedData.NumberText = string_mdEditAddress.Substring(res);
+						formattedData.TownKana = strEditAddress.Substring(res);
 						m_strTownKanji = "";
 					}
-					formattedData.Prefecture = m_strPrefKana;
-					formattedData.Town = m_strCityKana;
+					formattedData.PrefKana = m_strPrefKana;
+					formattedData.CityKana = m_strCityKana;
 					PostalCodeFormatter.ApplyKanaFlags(m_KanaType, ref formattedData);
-					m_strPrefKana = formattedData.Prefecture;
-					m_strCityKana = formattedData.Town;
-					m_strTownKana = formattedData.NumberText;
+					m_strPrefKana = formattedData.PrefKana;
+					m_strCityKana = formattedData.CityKana;
+					m_strTownKana = formattedData.TownKana;
 					m_strNo = formattedData.Remainder;
 					m_Status = 0;
 					return true;
@@ -885,19 +885,19 @@ namespace Gartavan.PostKit2
 		/// <summary>
 		/// Each part is converted twice and then trimmed; null values pass through without a trim.
 		/// </summary>
-		private void GetRtStructString(ref string m_strTmpPrefKana, ref string strTmpCityKana, ref string strTmpKanaAddress)
+		private void GetRtStructString(ref string strTmpPrefKana, ref string strTmpCityKana, ref string strTmpKanaAddress)
 		{
-			m_strTmpPrefKana = TextConverter.NormalizeLocale(2097152, m_strPrefKana);
-			strTmpCityKana = TextConverter.NormalizeLocale(2097152, m_strCityKana);
-			strTmpKanaAddress = TextConverter.NormalizeLocale(2097152, m_strTownKana);
+			strTmpPrefKana = TextConverter.NormalizeLocale(NativeMethods.LCMAP_KATAKANA, m_strPrefKana);
+			strTmpCityKana = TextConverter.NormalizeLocale(NativeMethods.LCMAP_KATAKANA, m_strCityKana);
+			strTmpKanaAddress = TextConverter.NormalizeLocale(NativeMethods.LCMAP_KATAKANA, m_strTownKana);
 
-			m_strTmpPrefKana = TextConverter.NormalizeLocale(4194304, m_strTmpPrefKana);
-			strTmpCityKana = TextConverter.NormalizeLocale(4194304, strTmpCityKana);
-			strTmpKanaAddress = TextConverter.NormalizeLocale(4194304, strTmpKanaAddress);
+			strTmpPrefKana = TextConverter.NormalizeLocale(NativeMethods.LCMAP_HALFWIDTH, strTmpPrefKana);
+			strTmpCityKana = TextConverter.NormalizeLocale(NativeMethods.LCMAP_HALFWIDTH, strTmpCityKana);
+			strTmpKanaAddress = TextConverter.NormalizeLocale(NativeMethods.LCMAP_HALFWIDTH, strTmpKanaAddress);
 
-			if (m_strTmpPrefKana != null)
+			if (strTmpPrefKana != null)
 			{
-				m_strTmpPrefKana = m_strTmpPrefKana.Trim();
+				strTmpPrefKana = strTmpPrefKana.Trim();
 			}
 			if (strTmpCityKana != null)
 			{
@@ -910,9 +910,9 @@ namespace Gartavan.PostKit2
 		}
 		public string GetBarcodeString()
 		{
-			string string_mdEditAddress;
+			string strEditAddress;
 			string postCode;
-			string temp_string_mdEditAddress;
+			string strTmpEditAddress;
 			int m, k, res;
 			bool flag = false;
 
@@ -954,7 +954,7 @@ namespace Gartavan.PostKit2
 			}
 
 			// A postal code set by the caller takes priority over the code found from the address.
-			postCode = TextConverter.NormalizeLocale(4194304, m_strPostCode7);
+			postCode = TextConverter.NormalizeLocale(NativeMethods.LCMAP_HALFWIDTH, m_strPostCode7);
 			postCode = postCode.Trim();
 
 			if (postCode != null && postCode.Length > 0)
@@ -974,20 +974,20 @@ namespace Gartavan.PostKit2
 				flag = true;
 			}
 
-			temp_string_mdEditAddress = TextConverter.NormalizeLocale(8388608, m_strAddress);
+			strTmpEditAddress = TextConverter.NormalizeLocale(NativeMethods.LCMAP_FULLWIDTH, m_strAddress);
 
-			string_mdEditAddress = TextConverter.TrimSpaces(temp_string_mdEditAddress);
+			strEditAddress = TextConverter.TrimSpaces(strTmpEditAddress);
 
-			if (string_mdEditAddress == null || string_mdEditAddress.Length < 1)
+			if (strEditAddress == null || strEditAddress.Length < 1)
 			{
 				m_Status = 11;
 				return "";
 			}
 
 			res = 0;
-			k = AddressParser.FormatConvert(SplitAddressMode.pkKanji, string_mdEditAddress, ref res, m_TmpIndex);
-			temp_string_mdEditAddress = TextConverter.ApplyReplacements(string_mdEditAddress, 0, m_IdxKanaList);
-			m = AddressParser.Splitter(SplitAddressMode.pkKanji, ref k, true, ref res, temp_string_mdEditAddress, m_DicMode, m_Idx, m_IdxKanjiList, m_TmpIndex);
+			k = AddressParser.FormatConvert(SplitAddressMode.pkKanji, strEditAddress, ref res, m_TmpIndex);
+			strTmpEditAddress = TextConverter.ApplyReplacements(strEditAddress, 0, m_IdxKanaList);
+			m = AddressParser.Splitter(SplitAddressMode.pkKanji, ref k, true, ref res, strTmpEditAddress, m_DicMode, m_Idx, m_IdxKanjiList, m_TmpIndex);
 
 			if (m == -1)
 			{
@@ -997,7 +997,7 @@ namespace Gartavan.PostKit2
 
 			AddressDataTypes.MatchResult formattedData;
 			formattedData = new AddressDataTypes.MatchResult();
-			bool ret = AddressMatcher.MatchAddressText(k, m, ref formattedData, string_mdEditAddress, res, false, SplitAddressMode.pkKanji, m_Flag, m_fs, m_Dic, m_Idx, m_TmpIndex, m_IdxKanaList);
+			bool ret = AddressMatcher.MatchAddressText(k, m, ref formattedData, strEditAddress, res, false, SplitAddressMode.pkKanji, m_Flag, m_fs, m_Dic, m_Idx, m_TmpIndex, m_IdxKanaList);
 			// When the address does not match, a caller-supplied postal code still allows a
 			// barcode, built from the unparsed remainder of the address.
 			if (!ret)
@@ -1011,27 +1011,27 @@ namespace Gartavan.PostKit2
 				{
 					if (formattedData.Remainder == "")
 					{
-						formattedData.Remainder = string_mdEditAddress.Substring(res);
+						formattedData.Remainder = strEditAddress.Substring(res);
 					}
 				}
 			}
 			if (!flag)
 			{
-				// Without a caller code, the match score is used as the code and padded to 7
-				// digits; for example, a score of 1234567 gives "1234567".
-				if (formattedData.Remainder == "" && formattedData.Score <= 0)
+				// Without a caller code, the matched entry's postal code is used, padded to 7
+				// digits; for example, 10001 gives "0010001".
+				if (formattedData.Remainder == "" && formattedData.PostCode7 <= 0)
 				{
 					m_Status = 15;
 					return "";
 				}
-				postCode = formattedData.Score.ToString("d07");
+				postCode = formattedData.PostCode7.ToString("d07");
 				if (postCode[5] == '0' && postCode[6] == '0')
 				{
 					m_Status = 16;
 					return "";
 				}
 			}
-			formattedData.Remainder = TextConverter.NormalizeLocale(4194304, formattedData.Remainder);
+			formattedData.Remainder = TextConverter.NormalizeLocale(NativeMethods.LCMAP_HALFWIDTH, formattedData.Remainder);
 			// When the match failed, status 13 is kept even though a barcode string is returned.
 			if (ret)
 			{

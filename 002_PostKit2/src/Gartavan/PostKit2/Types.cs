@@ -94,18 +94,17 @@ namespace Gartavan.PostKit2
 		}
 
 		/// <summary>
-		/// What a match or a read hands back: Prefecture, Town and NumberText are the prefecture's,
-		/// the city's and the town's kana, MatchedText the town in kanji, Remainder the rest of the
-		/// address, Score the 7-digit postal code as a number.
+		/// What a match or a read hands back: Remainder is the rest of the address, PostCode7 the
+		/// 7-digit postal code as a number.
 		/// </summary>
 		internal class MatchResult
 		{
-			public string MatchedText;
-			public string Prefecture;
-			public string Town;
-			public string NumberText;
+			public string TownKanji;
+			public string PrefKana;
+			public string CityKana;
+			public string TownKana;
 			public string Remainder = "";
-			public int Score;
+			public int PostCode7;
 			public string PostCode5 = "";
 			public string PrefKanji = "";
 			public string CityKanji = "";
