@@ -48,7 +48,7 @@ namespace JalribexEcho
 				catch (Exception ex)
 				{
 					Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex);
-					MessageBox.Show("JalribexEcho.mdb" + (LandaRo.ERRORMSG.InitErrorMsg(14)).ToString(), "データインストール", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+					MessageBox.Show("JalribexEcho.mdb" + LandaRo.ERRORMSG.InitErrorMsg(14), "データインストール", MessageBoxButtons.OK, MessageBoxIcon.Hand);
 					Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError();
 					Microsoft.VisualBasic.CompilerServices.ProjectData.EndApp();
 					return;
@@ -64,7 +64,7 @@ namespace JalribexEcho
 				catch (Exception ex)
 				{
 					Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(ex);
-					MessageBox.Show("csv.mdb" + (LandaRo.ERRORMSG.InitErrorMsg(14)).ToString(), "データインストール", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+					MessageBox.Show("csv.mdb" + LandaRo.ERRORMSG.InitErrorMsg(14), "データインストール", MessageBoxButtons.OK, MessageBoxIcon.Hand);
 					Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError();
 					Microsoft.VisualBasic.CompilerServices.ProjectData.EndApp();
 					return;
@@ -84,16 +84,15 @@ namespace JalribexEcho
 		/// </summary>
 		public static object INIFileRead()
 		{
-			object functionReturnValue = null;
 			// 各種INFファイルの読み込み
 			try
 			{
-				System.Data.OleDb.OleDbDataAdapter myOleDbcommand;
-				System.Data.DataSet MOleDbconnection;
+				System.Data.OleDb.OleDbDataAdapter MasterUserEntryDA;
+				System.Data.DataSet MasterUserEntryDS;
 				int int_i;
-				int int_j;
-				int int_k;
 				int int_len1;
+				int int_len2;
+				int int_len3;
 				string strJPTel = null;
 				string strTelChar;
 
@@ -105,11 +104,11 @@ namespace JalribexEcho
 				Module1.GOleDbconnection = new System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " + LandaRo.InitialValues.IniJalribex_InitialValues("GenzaiFileName") + ";");
 
 				// MasterUserEntry読み込み(付加意見用データ出力）
-				myOleDbcommand = new System.Data.OleDb.OleDbDataAdapter(new System.Data.OleDb.OleDbCommand("SELECT * FROM MasterUserEntry", Module1.objOleDbconnection));
-				MOleDbconnection = new System.Data.DataSet();
+				MasterUserEntryDA = new System.Data.OleDb.OleDbDataAdapter(new System.Data.OleDb.OleDbCommand("SELECT * FROM MasterUserEntry", Module1.objOleDbconnection));
+				MasterUserEntryDS = new System.Data.DataSet();
 				// Fill opens and closes the connection itself when it is closed, so no explicit
 				// Open is needed here.
-				myOleDbcommand.Fill(MOleDbconnection, "MasterUserEntry");
+				MasterUserEntryDA.Fill(MasterUserEntryDS, "MasterUserEntry");
 				// The XML folder is created on demand, because WriteXml does not create missing
 				// directories.
 				if (!System.IO.Directory.Exists(Module1.ReportsXMLPath + "\\"))
@@ -118,44 +117,41 @@ namespace JalribexEcho
 				}
 				// The schema is written with the data so that UserList.xml can be read back with
 				// typed columns.
-				MOleDbconnection.WriteXml(Module1.ReportsXMLPath + "\\UserList.xml", System.Data.XmlWriteMode.WriteSchema);
+				MasterUserEntryDS.WriteXml(Module1.ReportsXMLPath + "\\UserList.xml", System.Data.XmlWriteMode.WriteSchema);
 				// Only the first row of MasterUserEntry is read. An empty table makes
 				// DefaultView[0] throw, so the connection close at the end is skipped and the
 				// message box below is shown.
-				Module1.TeraPost = MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["PostalCode"].ToString();
-				Module1.TeraAddress = Microsoft.VisualBasic.Strings.StrConv(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Address1"].ToString(), Microsoft.VisualBasic.VbStrConv.Wide);
-				Module1.Sangou = MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["MountainTitle"].ToString();
-				Module1.CultShuuha = MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Sect"].ToString();
+				Module1.TeraPost = MasterUserEntryDS.Tables["MasterUserEntry"].DefaultView[0]["PostalCode"].ToString();
+				Module1.TeraAddress = Microsoft.VisualBasic.Strings.StrConv(MasterUserEntryDS.Tables["MasterUserEntry"].DefaultView[0]["Address1"].ToString(), Microsoft.VisualBasic.VbStrConv.Wide);
+				Module1.Sangou = MasterUserEntryDS.Tables["MasterUserEntry"].DefaultView[0]["MountainTitle"].ToString();
+				Module1.CultShuuha = MasterUserEntryDS.Tables["MasterUserEntry"].DefaultView[0]["Sect"].ToString();
 				// The three phone numbers are widened to full-width and joined with "│". An empty
 				// Tel2 still leaves both separators, giving "ＴＥＬ１││ＴＥＬ３".
-				Module1.TeraTel = Microsoft.VisualBasic.Strings.StrConv(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel1"].ToString(), Microsoft.VisualBasic.VbStrConv.Wide) + "│" + Microsoft.VisualBasic.Strings.StrConv(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel2"].ToString(), Microsoft.VisualBasic.VbStrConv.Wide) + "│" + Microsoft.VisualBasic.Strings.StrConv(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel3"].ToString(), Microsoft.VisualBasic.VbStrConv.Wide);
-				int int_i0 = 1;
+				Module1.TeraTel = Microsoft.VisualBasic.Strings.StrConv(MasterUserEntryDS.Tables["MasterUserEntry"].DefaultView[0]["Tel1"].ToString(), Microsoft.VisualBasic.VbStrConv.Wide) + "│" + Microsoft.VisualBasic.Strings.StrConv(MasterUserEntryDS.Tables["MasterUserEntry"].DefaultView[0]["Tel2"].ToString(), Microsoft.VisualBasic.VbStrConv.Wide) + "│" + Microsoft.VisualBasic.Strings.StrConv(MasterUserEntryDS.Tables["MasterUserEntry"].DefaultView[0]["Tel3"].ToString(), Microsoft.VisualBasic.VbStrConv.Wide);
 				// Len returns 0 for an empty field, so this loop then adds nothing.
-				int_len1 = Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(Microsoft.VisualBasic.Strings.Len(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel1"].ToString()));
-				for (int_i = int_i0; int_i <= int_len1; int_i++)
+				int_len1 = Microsoft.VisualBasic.Strings.Len(MasterUserEntryDS.Tables["MasterUserEntry"].DefaultView[0]["Tel1"].ToString());
+				for (int_i = 1; int_i <= int_len1; int_i++)
 				{
 					// Each digit picks one kanji from this ten-character table: digit d maps to
 					// position d+1, so "0" gives 〇 and "7" gives 七. A hyphen, space or other
 					// non-digit is kept as it is.
-					strTelChar = Microsoft.VisualBasic.Strings.Mid(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel1"].ToString(), int_i, 1);
+					strTelChar = Microsoft.VisualBasic.Strings.Mid(MasterUserEntryDS.Tables["MasterUserEntry"].DefaultView[0]["Tel1"].ToString(), int_i, 1);
 					strJPTel = strJPTel + (Microsoft.VisualBasic.Information.IsNumeric(strTelChar) ? Microsoft.VisualBasic.Strings.Mid("〇一二三四五六七八九", Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(strTelChar) + 1, 1) : strTelChar);
 				}
 				// The kanji string keeps the same "│" separators as TeraTel, so both strings split
 				// into three parts in the same way.
 				strJPTel = strJPTel + "│";
-				int int_j0 = 1;
-				int_j = Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(Microsoft.VisualBasic.Strings.Len(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel2"].ToString()));
-				for (int_i = int_j0; int_i <= int_j; int_i++)
+				int_len2 = Microsoft.VisualBasic.Strings.Len(MasterUserEntryDS.Tables["MasterUserEntry"].DefaultView[0]["Tel2"].ToString());
+				for (int_i = 1; int_i <= int_len2; int_i++)
 				{
-					strTelChar = Microsoft.VisualBasic.Strings.Mid(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel2"].ToString(), int_i, 1);
+					strTelChar = Microsoft.VisualBasic.Strings.Mid(MasterUserEntryDS.Tables["MasterUserEntry"].DefaultView[0]["Tel2"].ToString(), int_i, 1);
 					strJPTel = strJPTel + (Microsoft.VisualBasic.Information.IsNumeric(strTelChar) ? Microsoft.VisualBasic.Strings.Mid("〇一二三四五六七八九", Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(strTelChar) + 1, 1) : strTelChar);
 				}
 				strJPTel = strJPTel + "│";
-				int int_k0 = 1;
-				int_k = Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(Microsoft.VisualBasic.Strings.Len(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel3"].ToString()));
-				for (int_i = int_k0; int_i <= int_k; int_i++)
+				int_len3 = Microsoft.VisualBasic.Strings.Len(MasterUserEntryDS.Tables["MasterUserEntry"].DefaultView[0]["Tel3"].ToString());
+				for (int_i = 1; int_i <= int_len3; int_i++)
 				{
-					strTelChar = Microsoft.VisualBasic.Strings.Mid(MOleDbconnection.Tables["MasterUserEntry"].DefaultView[0]["Tel3"].ToString(), int_i, 1);
+					strTelChar = Microsoft.VisualBasic.Strings.Mid(MasterUserEntryDS.Tables["MasterUserEntry"].DefaultView[0]["Tel3"].ToString(), int_i, 1);
 					strJPTel = strJPTel + (Microsoft.VisualBasic.Information.IsNumeric(strTelChar) ? Microsoft.VisualBasic.Strings.Mid("〇一二三四五六七八九", Microsoft.VisualBasic.CompilerServices.Conversions.ToInteger(strTelChar) + 1, 1) : strTelChar);
 				}
 				Module1.JPTeraTel = strJPTel;
@@ -167,7 +163,7 @@ namespace JalribexEcho
 			catch (Exception e)
 			{
 				Microsoft.VisualBasic.CompilerServices.ProjectData.SetProjectError(e);
-				Microsoft.VisualBasic.Interaction.MsgBox((object) ("データベースが異常です。jalribex" + "Echo.INIファイルを確認してください"));
+				Microsoft.VisualBasic.Interaction.MsgBox("データベースが異常です。jalribexEcho.INIファイルを確認してください");
 				Microsoft.VisualBasic.CompilerServices.ProjectData.ClearProjectError();
 			}
 			// ファイル削除区分
@@ -184,7 +180,7 @@ namespace JalribexEcho
 			}
 
 			// This always returns null.
-			return functionReturnValue;
+			return null;
 		}
 	}
 }
