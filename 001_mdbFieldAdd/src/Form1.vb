@@ -207,13 +207,13 @@ Public Class Form1
             Try
                 ' The source path comes from the EchoFileName setting, while the schema steps
                 ' above use the fixed path C:\JalribexEcho\JalribexEcho.mdb.
-                Dim defaultsPath As String = InitialValues.Ini_InitialValues("EchoFileName").ToString
+                Dim echoFilePath As String = InitialValues.Ini_InitialValues("EchoFileName").ToString
                 datafile = "C:\JalribexEcho\JalribexEcho"
                 ' Minute precision, e.g. yyyyMMddHHmm gives twelve digits, so the copy is
                 ' C:\JalribexEcho\JalribexEcho plus those digits plus .mdb; two runs in the same minute
                 ' produce the same name.
                 tmpdate = Format(Date.Now, "yyyyMMddHHmm")
-                FileSystem.FileCopy(defaultsPath, datafile & tmpdate & ".mdb")
+                FileSystem.FileCopy(echoFilePath, datafile & tmpdate & ".mdb")
             Catch excep As Exception
                 MessageBox.Show(excep.Message, "データバックアップ", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 ' A failed backup jumps past the deletions and the dataconv launch, so member
